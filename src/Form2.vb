@@ -57,6 +57,9 @@ Public Class Form2
             ' Rename the second player.
             Me.lblPlayer2.Text = "Player2:"
 
+            ' Rename the first player's won text.
+            Me.lblP1win.Text = "Player1 Wins!"
+
             ' Rename the second player's won text.
             Me.lblP2win.Text = "Player2 Wins!"
 

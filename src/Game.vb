@@ -288,11 +288,11 @@ Public Class Game
             awin.Winincol(Win)
         Next
 
-        For Win As Integer = 0 To 7 Step 1 'If winner found display who won
+        For Win As Integer = 0 To 4 Step 1 'If winner found display who won
             awin.Wininleftdiag(Win)
         Next
 
-        For Win As Integer = 0 To 7 Step 1 'If winner found display who won
+        For Win As Integer = 0 To 4 Step 1 'If winner found display who won
             awin.Wininrightdiag(Win)
         Next
 
