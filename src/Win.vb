@@ -35,7 +35,7 @@ Public Class Win
             rangecheck = Start_Check
 
             'Check for a row of four same-color disks on the board 'grid'
-            Do Until rangecheck > End_Check
+            Do Until rangecheck > End_Check Or winner
                 ' The four cells are 1 apart in the same row.
                 Addcheck = Form2.getGame.getGrid(rangecheck) + Form2.getGame.getGrid(rangecheck + 1) + Form2.getGame.getGrid(rangecheck + 2) + Form2.getGame.getGrid(rangecheck + 3) 'adds up scoares
                 If Addcheck = 4 Then  'Checks if its 4 (the power of one player
@@ -79,7 +79,7 @@ Public Class Win
             rangecheck = Start_Check
 
             'Check for a row of four same-color disks on the board 'grid'
-            Do Until rangecheck > End_Check
+            Do Until rangecheck > End_Check Or winner
                 ' Cells 8 apart stack vertically, from the start row down three rows.
                 Addcheck = Form2.getGame.getGrid(rangecheck) + Form2.getGame.getGrid(rangecheck + 8) + Form2.getGame.getGrid(rangecheck + 8 + 8) + Form2.getGame.getGrid(rangecheck + 8 + 8 + 8) 'adds up scoares
                 If Addcheck = 4 Then  'Checks if its 4 (the power of one player
@@ -115,7 +115,7 @@ Public Class Win
             End_Check = aRange.getleftdiag(X, 2)
             rangecheck = Start_Check
             'start look for a row of four same-color disks on the board 'grid'
-            Do Until rangecheck > End_Check
+            Do Until rangecheck > End_Check Or winner
                 ' A step of 9 moves down one row and right one column.
                 Addcheck = Form2.getGame.getGrid(rangecheck) + Form2.getGame.getGrid(rangecheck + 9) + Form2.getGame.getGrid(rangecheck + 9 + 9) + Form2.getGame.getGrid(rangecheck + 9 + 9 + 9)
                 If Addcheck = 4 Then  'Checks if its 4 (the power of one player
@@ -152,7 +152,7 @@ Public Class Win
             End_Check = aRange.getrightdiag(X, 2)
             rangecheck = Start_Check
 
-            Do Until rangecheck > End_Check
+            Do Until rangecheck > End_Check Or winner
                 ' A step of 7 moves down one row and left one column.
                 Addcheck = Form2.getGame.getGrid(rangecheck) + Form2.getGame.getGrid(rangecheck + 7) + Form2.getGame.getGrid(rangecheck + 7 + 7) + Form2.getGame.getGrid(rangecheck + 7 + 7 + 7)
                 If Addcheck = 4 Then  'Checks if its 4 (the power of one player

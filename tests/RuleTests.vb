@@ -65,13 +65,14 @@ Public Class RuleTests
 
     <Fact>
     Public Sub AWinIsScoredOnceUntilSetGrid()
+        ' Filling the gap makes five in a row: two windows of four, one win.
         OpenBoard(False)
-        Place(1, 0, 1, 2, 3)
-        Place(-1, 4, 4, 4, 4)
+        Place(1, 0, 1, 3, 4, 2)
+        Place(-1, 5, 5, 5, 5)
         Assert.Equal({"1", "0"}, {Window.lblP1.Text, Window.lblP2.Text})
         Assert.False(Window.lblP2win.Visible)
         Window.cmdReset.PerformClick()
-        Place(-1, 4, 4, 4, 4)
+        Place(-1, 5, 5, 5, 5)
         Assert.Equal({"1", "1"}, {Window.lblP1.Text, Window.lblP2.Text})
     End Sub
 
