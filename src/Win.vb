@@ -79,7 +79,7 @@ Public Class Win
             rangecheck = Start_Check
 
             'Check for a row of four same-color disks on the board 'grid'
-            Do Until rangecheck > End_Check Or winner
+            Do Until rangecheck > End_Check
                 ' Cells 8 apart stack vertically, from the start row down three rows.
                 Addcheck = Form2.getGame.getGrid(rangecheck) + Form2.getGame.getGrid(rangecheck + 8) + Form2.getGame.getGrid(rangecheck + 8 + 8) + Form2.getGame.getGrid(rangecheck + 8 + 8 + 8) 'adds up scoares
                 If Addcheck = 4 Then  'Checks if its 4 (the power of one player
