@@ -315,8 +315,7 @@ Public Class Check
                         s = e + 8
                     End If
                     If (f = re) Then
-                        ' In this method both bounds on s use 36 rather than 64.
-                        If ((s) + 8 < 36 And (s + 8) > -1) Then
+                        If ((s) + 8 < 64 And (s + 8) > -1) Then
                             If (Form2.getGame(s + 8) <> 0) Then
                                 If (Form2.getGame(s) = 0) Then
                                     If (s < 64 And s >= 56) Then
@@ -341,7 +340,7 @@ Public Class Check
                                 End If
                             End If
                         Else
-                            If (s < 36 And s > -1) Then
+                            If (s < 64 And s > -1) Then
                                 If (Form2.getGame(s) = 0) Then
                                     If (s < 64 And s >= 56) Then
                                         b = s - 56

@@ -7,12 +7,14 @@ Public Class Circle
         Dim mid = Color.FromArgb(5, 5, 5)  ' creates a new colour
         brush = New SolidBrush(System.Drawing.Color.Red)
         area.FillEllipse(brush, X, Y, 40, 40)
+        brush.Dispose()
     End Sub
     Public Sub FillYellow(ByVal area As Graphics, ByVal X As Integer, ByVal Y As Integer)
         Dim brush As SolidBrush
         Dim mid = Color.FromArgb(5, 5, 5)  ' creates a new colour
         brush = New SolidBrush(System.Drawing.Color.Yellow)
         area.FillEllipse(brush, X, Y, 40, 40)
+        brush.Dispose()
     End Sub
     ''' <summary>
     ''' Constructing a Circle paints an empty white slot with a dark outline; FillRed and FillYellow
@@ -23,8 +25,10 @@ Public Class Circle
         Dim p As Pen = New Pen(mid)
         Dim brush As SolidBrush
         brush = New SolidBrush(System.Drawing.Color.White)
-        area.DrawEllipse(p, X, Y, 40, 40)
         area.FillEllipse(brush, X, Y, 40, 40)
+        area.DrawEllipse(p, X, Y, 40, 40)
+        p.Dispose()
+        brush.Dispose()
     End Sub
 
 End Class

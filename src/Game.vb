@@ -73,6 +73,7 @@ Public Class Game
 
         ' area and disk are assigned only here, so Reset must run before drop, Comp_drop or Win,
         ' which all draw through them.
+        If area IsNot Nothing Then area.Dispose()
         area = Form2.PicBox.CreateGraphics
         area.Clear(Color.DodgerBlue)
         ' Clears the win flag so the win checks run again for the new game.
@@ -222,7 +223,7 @@ Public Class Game
 
         Dim Fail As Integer = 0
         Dim New_Col As Integer
-        Dim ran As New Random()
+        Static ran As New Random()
 
         Dim Square As Integer
 
@@ -333,5 +334,6 @@ Public Class Game
         ' position.
         Dim ap As New System.Drawing.Pen(Color, 9) 'Sets the line color as the diskcolor 
         area.DrawLine(ap, locationX(P1) + 20, locationY(P1) + 20, locationX(P2) + 20, locationY(P2) + 20) 'draws the ine between the coordanates
+        ap.Dispose()
     End Sub
 End Class

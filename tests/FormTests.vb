@@ -44,6 +44,14 @@ Public Class FormTests
         DropButtons()(2).PerformClick()
         Assert.Equal(-1, Window.getGame(59))
         Assert.Equal({3, 1}, {Count(1), Count(-1)})
+
+        ' Cell 32 would complete 32, 41, 50, 59, but cell 40 below it is empty: no disc goes to column 0.
+        Window.cmdReset.PerformClick()
+        Place(-1, 1, 1, 2)
+        Place(1, 1, 2, 3)
+        Window.getGame.setPlayer = -1
+        Window.getGame.getCheck.Checkleftdiag(4)
+        Assert.Equal({3, 3}, {Count(1), Count(-1)})
     End Sub
 
     <Fact>
