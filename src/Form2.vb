@@ -91,7 +91,7 @@ Public Class Form2
     End Sub
 
     ' The Drop button for colum 1.
-    Private Sub drop1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drop1.Click
+    Private Sub drop1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drop1.Click
 
         ' Check if the 2 Player game was selected.
         If gameType = 0 Then
@@ -125,7 +125,7 @@ Public Class Form2
     End Sub
 
     ' The Drop button for colum 3.
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drop3.Click
+    Private Sub drop3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drop3.Click
 
         ' Check if the 2 Player game was selected.
         If gameType = 0 Then
@@ -141,7 +141,7 @@ Public Class Form2
     End Sub
 
     ' The Drop button for colum 4.
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drop4.Click
+    Private Sub drop4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drop4.Click
 
         ' Check if the 2 Player game was selected.
         If gameType = 0 Then
@@ -157,7 +157,7 @@ Public Class Form2
     End Sub
 
     ' The Drop button for colum 5.
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drop5.Click
+    Private Sub drop5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drop5.Click
 
         ' Check if the 2 Player game was selected.
         If gameType = 0 Then
@@ -173,7 +173,7 @@ Public Class Form2
     End Sub
 
     ' The Drop button for colum 6.
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drop6.Click
+    Private Sub drop6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drop6.Click
 
         ' Check if the 2 Player game was selected.
         If gameType = 0 Then
@@ -189,7 +189,7 @@ Public Class Form2
     End Sub
 
     ' The Drop button for colum 7.
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drop7.Click
+    Private Sub drop7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drop7.Click
 
         ' Check if the 2 Player game was selected.
         If gameType = 0 Then
@@ -205,7 +205,7 @@ Public Class Form2
     End Sub
 
     ' The Drop button for colum 8.
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drop8.Click
+    Private Sub drop8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drop8.Click
 
         ' Check if the 2 Player game was selected.
         If gameType = 0 Then
