@@ -4,14 +4,12 @@
 Public Class Circle
     Public Sub FillRed(ByVal area As Graphics, ByVal X As Integer, ByVal Y As Integer)
         Dim brush As SolidBrush
-        Dim mid = Color.FromArgb(5, 5, 5)  ' creates a new colour
         brush = New SolidBrush(System.Drawing.Color.Red)
         area.FillEllipse(brush, X, Y, 40, 40)
         brush.Dispose()
     End Sub
     Public Sub FillYellow(ByVal area As Graphics, ByVal X As Integer, ByVal Y As Integer)
         Dim brush As SolidBrush
-        Dim mid = Color.FromArgb(5, 5, 5)  ' creates a new colour
         brush = New SolidBrush(System.Drawing.Color.Yellow)
         area.FillEllipse(brush, X, Y, 40, 40)
         brush.Dispose()
